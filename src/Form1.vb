@@ -1,0 +1,346 @@
+Public Class Form1
+
+    Public Sub New()
+        MyBase.New()
+
+        'この呼び出しは Windows フォーム デザイナで必要です。
+        InitializeComponent()
+
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        F2 = Me
+
+    End Sub
+    ''' <summary>
+    ''' Draws one sheet onto ob, scaling both fonts by bai. ob and ob2 are late bound, so ob2 must
+    ''' expose combobox13 and ob must support Clear and DrawString.
+    ''' </summary>
+    Public Sub disp(ByVal ob2 As Object, _
+                    ByVal ob As Object, _
+                    ByVal bai As Object)
+        Dim zongen As haichi
+        Dim br As New System.Drawing.SolidBrush(Color.Black)
+        Dim ft As New System.Drawing.Font("MS 明朝", CInt(8 * bai))
+        Dim ft1 As New System.Drawing.Font("MS 明朝", CInt(6 * bai))
+        Dim zyoutai(50) As String
+        Dim kai As String
+        Dim i1 As Integer
+        Dim i As Integer
+        Dim i2 As Integer
+        Dim sty As Integer
+        Dim count As Integer
+
+        count = 0
+        ' Each try clears the canvas and draws a fresh layout. After 30 failed tries it asks for
+        ' other settings and leaves the last try on the canvas.
+        Do
+            ob.Clear(Color.White)
+            ob.DrawString("お店に、はらうお金を鉛筆で塗ろう   ", ft, br, 5, 5)
+            ob.DrawString("[" + ob2.combobox13.text + "]", ft1, br, 350, 5)
+            Dim utu As Boolean
+            zongen = New haichi(2, 4)
+            ' A False result means this layout is rejected and the loop tries again. CheckBox4
+            ' ("おつりあり") is passed through as the change option.
+            utu = zongen.naraberu(ob2, ob, bai, zyoutai, CheckBox4.Checked)
+            count = count + 1
+
+            If count > 30 Then
+                MsgBox("設定をかえてください")
+                Exit Do
+            Else
+                If utu = False Then
+                Else
+                    '////////////////////////////////////////解答をいれる
+                    If CheckBox3.Checked = True Then
+                        kai = ""
+                        ' Reads zyoutai(0) to zyoutai(7), one answer per cell of the 2 by 4
+                        ' layout, numbered 1 to 8. Str puts a leading space before positive
+                        ' numbers, giving "< 1>".
+                        For i1 = 0 To 3
+                            For i = 0 To 1
+                                kai = kai & "<" & Str(i + i1 * 2 + 1) & ">" & zyoutai(i + i1 * 2) & "  "
+
+                            Next
+
+                        Next
+                        ft1 = New System.Drawing.Font("MS 明朝", CInt(8 * bai * 0.4))
+
+                        '/////////////////////////////////////////////////////////////////
+
+                        count = 0
+                        ' count is reused here as the line counter. This is only safe because Exit
+                        ' Do follows, so the retry limit is never checked again.
+                        sty = 1100
+                        i2 = 200
+                        ' Wraps the key every 200 characters, 10 units apart from y = 1100. For
+                        ' 450 characters, lines go at 1100 and 1110, and the last 50 at 1120.
+                        While Len(kai) > i2
+
+                            ob.DrawString(Left(kai, i2), ft1, br, 5, sty + 10 * count)
+
+                            kai = Right(kai, Len(kai) - i2)
+
+                            count = count + 1
+                        End While
+
+
+                        ob.DrawString(kai, ft1, br, 5, sty + 10 * count)
+
+                    End If
+                    Exit Do
+                End If
+            End If
+        Loop
+
+
+    End Sub
+
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Disp_print1.picturebox_disp()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Disp_print1.print_doc()
+    End Sub
+
+    Private Sub ComboBox13_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox13.DropDown
+        Dim log As String
+        ' Lists the settings files in the current directory without their 4-character ".dat"
+        ' extension. Any error leaves the list empty.
+        ComboBox13.Items.Clear()
+        Try
+            Dim fn As String
+            For Each fn In My.Computer.FileSystem.GetFiles( _
+               My.Computer.FileSystem.CurrentDirectory, _
+               Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, _
+               "*.dat")
+
+
+                log = My.Computer.FileSystem.GetName(fn)
+                ComboBox13.Items.Add(Left(log, Len(log) - 4))
+
+
+            Next
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+
+
+    Private Sub ComboBox13_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ComboBox13.KeyDown
+        ' Typing a name shows the save button. Saving hides it again.
+        Button4.Visible = True
+    End Sub
+
+    Private Sub ComboBox13_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox13.SelectedIndexChanged
+
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        ' The first write replaces any existing file and every later write appends. Each field
+        ' ends with vbCr. ComboBox13_TextChanged reads the fields back by position, so both
+        ' methods must keep the same order.
+        My.Computer.FileSystem.WriteAllText( _
+                    ComboBox13.Text & ".dat", _
+                    ComboBox1.Text & vbCr, False)
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox2.Text & vbCr, True)
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox3.Text & vbCr, True)
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox4.Text & vbCr, True)
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox5.Text & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox6.Text & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox7.Text & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox8.Text & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox9.Text & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox10.Text & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+        ComboBox13.Text & ".dat", _
+        ComboBox11.Text & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox12.Text & vbCr, True)
+        '/////////////////////////////////////////////////////
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            CheckBox2.Checked.ToString & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            CheckBox3.Checked.ToString & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            CheckBox4.Checked.ToString & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox14.Text & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox15.Text & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox16.Text & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox17.Text & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox18.Text & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox19.Text & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox20.Text & vbCr, True)
+
+        My.Computer.FileSystem.WriteAllText( _
+            ComboBox13.Text & ".dat", _
+            ComboBox21.Text & vbCr, True)
+
+
+        Button4.Visible = False
+    End Sub
+
+    Private Sub ComboBox13_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox13.TextChanged
+        Dim p1 As Integer
+        Try
+            Dim log As String
+            ' Runs on every text change, including keystrokes. A name with no matching file
+            ' throws, and the Catch leaves all controls unchanged.
+            log = My.Computer.FileSystem.ReadAllText(ComboBox13.Text & ".dat")
+            p1 = InStr(log, vbCr)
+
+            ' When no vbCr is left, p1 is 0 and Left gets -1, which throws. Fields read before
+            ' that point keep their new values and the rest keep their old ones.
+            ComboBox1.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox2.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox3.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox4.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox5.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox6.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox7.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox8.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox9.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox10.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox11.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox12.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ' The stored text comes from Boolean.ToString and is converted back to a Boolean on
+            ' assignment.
+            CheckBox2.Checked = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            CheckBox3.Checked = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            CheckBox4.Checked = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox14.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox15.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox16.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox17.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox18.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox19.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox20.Text = Left(log, p1 - 1)
+            log = Right(log, Len(log) - p1)
+            p1 = InStr(log, vbCr)
+
+            ComboBox21.Text = Left(log, p1 - 1)
+
+
+        Catch ex As Exception
+
+        End Try
+    End Sub
+End Class

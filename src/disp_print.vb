@@ -1,0 +1,43 @@
+Public Class disp_print
+    Inherits System.Windows.Forms.UserControl
+
+    Public Sub print_doc()
+        Dim dr As DialogResult
+
+        ' Set before ShowDialog so the chosen printer applies to PrintDocument1.
+        PrintDialog1.Document = PrintDocument1
+
+        dr = PrintDialog1.ShowDialog
+
+        If dr = DialogResult.OK Then
+            PrintDocument1.Print()
+        End If
+
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        ' Scale 1.8 here against 1 on screen; one page only, as HasMorePages stays unset.
+        F2.disp(F2, e.Graphics, 1.8)
+
+    End Sub
+
+    Public Sub picturebox_disp()
+        ' CreateGraphics output is lost when the panel repaints.
+        F2.disp(F2, PictureBox1.CreateGraphics, 1)
+
+    End Sub
+
+    Private Sub disp_print_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PictureBox1.Width = Me.Width
+        PictureBox1.Height = Me.Height
+
+    End Sub
+
+    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+
+    End Sub
+
+    Private Sub Splitter1_SplitterMoved(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles Splitter1.SplitterMoved
+
+    End Sub
+End Class

@@ -1,0 +1,506 @@
+Partial Public Class mondai
+    Private m_waku As Rectangle
+    Private kingaku() As Integer = New Integer(5) {}
+    Private kingaku2() As Integer = New Integer(2) {}
+    Private dispflag As Boolean
+    Public subete, nedan As Integer
+    ''' <summary>
+    ''' Count arrays run by value, smallest first: 0=1, 1=5, 2=10 up to 8=10000. Power n of ten uses
+    ''' slot 2n for its 1-coin and 2n+1 for its 5-coin. Slot 9 is never filled in this class.
+    ''' </summary>
+    Public osaihu_c() As Integer = New Integer(9) {}
+    Public saihu_c() As Integer = New Integer(9) {}
+    Public harau_c() As Integer = New Integer(9) {}
+    Public optimize_c() As Integer = New Integer(9) {}
+    ''' <summary>
+    ''' kari5(n) counts the 5-coins of power n-1 that ficchi paired up in place of 1-coins of power
+    ''' n, so shokyo can give them back. kari5(0) is never set.
+    ''' </summary>
+    Public kari5() As Integer = New Integer(5) {}
+    Public pic(6, 4) As PictureBox
+    Public pi As PictureBox
+    Public pic2(3, 4) As PictureBox
+
+    Sub New(ByVal ob2 As Object, ByVal waku As Rectangle, ByRef picturebox1 As PictureBox)
+
+        Dim ii As Integer
+
+        init(waku)
+        dispflag = True
+
+        Dim i As Integer
+        ' UBound(pic, 1) is 6, so rows 0 to 5 are built with four boxes each. Row i shows
+        ' kingaku(i), largest coin first, and Tag keeps that row.
+        For i = 0 To UBound(pic, 1) - 1
+            For ii = 0 To 3
+                pic(i, ii) = New PictureBox
+                pic(i, ii).Visible = False
+                pic(i, ii).SizeMode = PictureBoxSizeMode.StretchImage
+                pic(i, ii).Tag = i
+                pic(i, ii).Image = ob2.ImageList1.Images(i)
+                picturebox1.Controls.Add(pic(i, ii))
+                AddHandler pic(i, ii).Click, AddressOf mixedcontrols_click
+            Next ii
+        Next i
+        For i = 0 To UBound(pic2, 1) - 1
+            For ii = 0 To 3
+                pic2(i, ii) = New PictureBox
+                pic2(i, ii).Visible = False
+                pic2(i, ii).SizeMode = PictureBoxSizeMode.StretchImage
+                pic2(i, ii).Tag = i
+                pic2(i, ii).Image = ob2.ImageList2.Images(i)
+                picturebox1.Controls.Add(pic2(i, ii))
+                AddHandler pic2(i, ii).Click, AddressOf mixedcontrols_click
+            Next ii
+        Next i
+
+    End Sub
+    Sub New(ByVal ob2 As Object, ByVal waku As Rectangle)
+        init(waku)
+        dispflag = False
+
+    End Sub
+    Private Sub init(ByVal wak As Rectangle)
+        m_waku = wak
+        subete = 0
+        nedan = 0
+        kingaku(0) = 500
+        kingaku(1) = 100
+        kingaku(2) = 50
+        kingaku(3) = 10
+        kingaku(4) = 5
+        kingaku(5) = 1
+        kingaku2(0) = 10000
+        kingaku2(1) = 5000
+        kingaku2(2) = 1000
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Maps a count-array index to its value: 0 gives 1, 5 gives 500, 6 gives 1000, 8 gives 10000.
+    ''' </summary>
+    Public Function kigaku_cal(ByVal i As Integer) As Integer
+
+        If i <= 5 Then
+            kigaku_cal = kingaku(5 - i)
+        Else
+            kigaku_cal = kingaku2(8 - i)
+        End If
+    End Function
+
+    ''' <summary>
+    ''' A click shrinks a coin by 3.2 and moves it 150 down, or reverses that exactly. tasikame
+    ''' counts boxes under height 40 as handed over, so this threshold must match it.
+    ''' </summary>
+    Public Sub mixedcontrols_click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        Dim ziku As Single = 3.2
+
+        If sender.height > 40 Then
+            sender.height = sender.height / ziku
+            sender.width = sender.width / ziku
+            sender.top = (sender.top / ziku) + 150
+            sender.left = (sender.left / ziku)
+        Else
+            sender.height = sender.height * ziku
+            sender.width = sender.width * ziku
+            sender.top = (sender.top * ziku) - (150 * ziku)
+            sender.left = (sender.left * ziku)
+        End If
+
+    End Sub
+    Public Function gazoload(ByVal ob2 As Object, ByVal ob As Object, ByVal bai As Object, ByVal tflg As Object) As Boolean
+
+        Dim brush_fo As New SolidBrush(Color.Black)
+        Dim fon As New Font("MS 明朝", 10)
+        Dim pen1 As New Pen(Color.Black)
+
+        Dim keta(5) As Integer
+
+        Dim gzr0, gzr As Rectangle
+
+
+        gzr0.X = m_waku.X
+        gzr0.Y = m_waku.Y
+        gzr0.Height = 30 * bai
+        gzr0.Width = 40 * bai
+
+        gzr.X = m_waku.X - 10 * bai
+        gzr.Y = m_waku.Y - 10 * bai
+        gzr.Height = m_waku.Height + 20 * bai
+        gzr.Width = m_waku.Width + 20 * bai
+
+        Dim grx1, grx2, grx3, grx4 As Integer
+
+
+        ' Gives low to high inclusive, with both ends half as likely. For example, digits 3, 0, 5,
+        ' 1 make a price of 1503.
+        grx1 = Int(ob2.ComboBox20.Text) + Int((Rnd() * (ob2.ComboBox21.Text - ob2.ComboBox20.Text)) + 0.5)
+        grx2 = Int(ob2.ComboBox18.Text) + Int((Rnd() * (ob2.ComboBox19.Text - ob2.ComboBox18.Text)) + 0.5)
+        grx3 = Int(ob2.ComboBox16.Text) + Int((Rnd() * (ob2.ComboBox17.Text - ob2.ComboBox16.Text)) + 0.5)
+        grx4 = Int(ob2.ComboBox14.Text) + Int((Rnd() * (ob2.ComboBox15.Text - ob2.ComboBox14.Text)) + 0.5)
+
+        nedan = grx1 + grx2 * 10 + grx3 * 100 + grx4 * 1000
+
+        If dispflag Then
+            f3.LNEDAN.Text = Str(nedan) & "円"
+        Else
+            ob.drawrectangle(pen1, gzr)
+
+            ob.DrawString(Str(nedan) & "円", fon, brush_fo, m_waku.X - 5 * bai, m_waku.Y + 30 * bai)
+        End If
+
+
+        ob.drawimage(ob2.ImageList2.Images(3), gzr0)
+
+        moneyrnd(ob2, tflg)
+
+
+        subete = moneydp(ob2, ob, bai, nedan)
+
+
+        If (subete >= nedan) Then
+            gazoload = True
+        Else
+            gazoload = False
+        End If
+
+    End Function
+    Private Sub moneyrnd(ByVal ob2 As Object, ByVal tflg As Object)
+
+        Dim i As Integer
+
+        For i = 0 To 8
+            osaihu_c(i) = 0
+        Next
+
+        For i = 0 To 4
+            kari5(i) = 0
+        Next
+
+        If tflg = True Then
+            ' For 1 yen ComboBox1 is the lower bound; from 5 yen up, the second box of each pair
+            ' is.
+            osaihu_c(0) = Int(Rnd() * (Val(ob2.ComboBox2.Text) - Val(ob2.ComboBox1.Text)) + Val(ob2.ComboBox1.Text) + 0.5)
+            osaihu_c(1) = Int(Rnd() * (Val(ob2.ComboBox3.Text) - Val(ob2.ComboBox4.Text)) + Val(ob2.ComboBox4.Text) + 0.5)
+            osaihu_c(2) = Int(Rnd() * (Val(ob2.ComboBox5.Text) - Val(ob2.ComboBox6.Text)) + Val(ob2.ComboBox6.Text) + 0.5)
+            osaihu_c(3) = Int(Rnd() * (Val(ob2.ComboBox7.Text) - Val(ob2.ComboBox8.Text)) + Val(ob2.ComboBox8.Text) + 0.5)
+            osaihu_c(4) = Int(Rnd() * (Val(ob2.ComboBox9.Text) - Val(ob2.ComboBox10.Text)) + Val(ob2.ComboBox10.Text) + 0.5)
+            osaihu_c(5) = Int(Rnd() * (Val(ob2.ComboBox11.Text) - Val(ob2.ComboBox12.Text)) + Val(ob2.ComboBox12.Text) + 0.5)
+
+            If ob2.CheckBox2.Checked = True Then
+                For i = 0 To 2
+                    Dim x As Integer
+                    ' Gives 0, 1 or 2 with chances 1/4, 1/2, 1/4. The notes stay 0 when the box is
+                    ' unchecked.
+                    x = Int(Rnd() * 2 + 0.5)
+                    osaihu_c(2 - i + 6) = x
+                Next
+            End If
+
+        Else
+
+            For i = 0 To 5
+                osaihu_c(i) = 4
+            Next
+            For i = 6 To 8
+                osaihu_c(i) = 2
+            Next
+
+        End If
+
+    End Sub
+    Private Sub picset(ByRef pic As PictureBox, ByVal waku As Rectangle)
+
+        Dim zz As Single = 1.2
+        pic.Height = waku.Height * zz
+        pic.Width = waku.Width * zz
+        pic.Left = waku.Left * zz
+        pic.Top = waku.Top * zz
+
+    End Sub
+
+    Public Function tasikame(ByRef x As String) As Integer
+
+        Dim i, j As Integer
+        Dim kingk, dikin As Integer
+        Dim fikin As Integer
+
+        Dim flag As Boolean = False
+
+        kingk = 0
+        For i = 0 To 5
+            harau_c(5 - i) = 0
+        Next
+        For i = 0 To 2
+            harau_c(2 - i + 6) = 0
+        Next
+
+        If dispflag Then
+
+            For i = 0 To 5
+                For j = 0 To 3
+                    If pic(i, j).Height < 40 And pic(i, j).Visible = True Then
+                        harau_c(5 - i) += 1
+                        kingk = kingk + kingaku(i)
+                    ElseIf pic(i, j).Visible = True Then
+                    End If
+                Next j
+            Next i
+
+            For i = 0 To 2
+                For j = 0 To 3
+
+                    If pic2(i, j).Height < 40 And pic2(i, j).Visible = True Then
+                        harau_c(2 - i + 6) += 1
+                        kingk = kingk + kingaku2(i)
+                    ElseIf pic2(i, j).Visible = True Then
+                    End If
+
+                Next j
+            Next i
+
+            ' This is the change, negative when short. It stays 0 when dispflag is False.
+            fikin = kingk - nedan
+            dikin = subete - kingk
+
+        End If
+        calc_saiteki()
+
+        x = ""
+        For i = 0 To 8
+            If optimize_c(i) > 0 Then
+                ' Prepending while i rises lists the largest denomination first.
+                x = Str(kigaku_cal(i)) & "円:" & Str(optimize_c(i)) & "   " & x
+                flag = True
+            End If
+        Next i
+
+        If flag = False Then
+            ' -1 means the plan holds no coin at all.
+            tasikame = -1
+        Else
+            tasikame = fikin
+        End If
+
+    End Function
+    Private Sub nketacalc(ByVal nedan As Integer, ByRef nedan_keta() As Integer, ByRef klen As Integer)
+
+        Dim i As Integer
+
+        ' Str puts a space before a non-negative number, so klen is the digit count plus one and
+        ' the last pass reads 0. For example, " 1503" gives klen 5 and digits 3,0,5,1,0.
+        klen = Len(Str(nedan))
+
+        For i = 0 To 4
+            nedan_keta(i) = 0
+        Next
+
+        For i = 0 To klen - 1
+            nedan_keta(i) = Val(Mid(Str(nedan), klen - i, 1))
+        Next
+
+    End Sub
+
+    ''' <summary>
+    ''' Pays each price digit exactly from the ones up, from a copy of the wallet. At the highest
+    ''' digit that can't be matched, zoka adds one larger coin, and the digits from the first
+    ''' failure up to it are handed back, since change covers them.
+    ''' </summary>
+    Private Sub calc_saiteki()
+
+        Dim i, j, nketa As Integer
+        Dim sign(9) As Integer
+        Dim front, startn As Integer
+        Dim nedan_keta(5) As Integer
+        Dim ficchiflag(5) As Boolean
+
+        nketacalc(nedan, nedan_keta, nketa)
+
+        For i = 0 To 8
+            optimize_c(i) = 0
+            saihu_c(i) = osaihu_c(i)
+            sign(i) = 0
+        Next
+
+        front = 0
+        Dim total As Boolean = True
+        Dim maxficchi As Integer = 99
+
+        ' ficchi still runs for every digit after a failure. maxficchi is the first failed digit,
+        ' or 99 when none failed.
+        For i = 0 To nketa - 2
+            ficchiflag(i) = False
+            ficchiflag(i) = ficchi(i, nedan_keta(i))
+            total = total And ficchiflag(i)
+            If total = False And maxficchi = 99 Then maxficchi = i
+        Next
+
+        If maxficchi = 0 Then
+            For i = nketa - 2 To 0 Step -1
+                If ficchiflag(i) = False Then
+                    front = zoka(i, nedan_keta(i))
+                    startn = front \ 2
+                    j = startn - 1
+                    ' zoka returns 0 when it found no coin, which makes j -1.
+                    If j = -1 Then Exit Sub
+                    ' When the extra coin is the 5-coin of a digit already matched, that power's
+                    ' 1-coins go back to the wallet.
+                    If ficchiflag(startn) = True Then
+                        If front Mod 2 = 1 Then
+                            saihu_c(front - 1) = saihu_c(front - 1) + optimize_c(front - 1)
+                            optimize_c(front - 1) = 0
+                        Else
+                        End If
+                    End If
+                    For j = startn - 1 To maxficchi + 1 Step -1
+                        shokyo(j)
+                    Next j
+                    ' With maxficchi 0 the ones digit is undone too. kari5(0) is 0, so index -1 is
+                    ' never touched.
+                    shokyo(0)
+                    Exit Sub
+                End If
+            Next i
+        Else
+            For i = nketa - 2 To 0 Step -1
+                If ficchiflag(i) = False Then
+                    front = zoka(i, nedan_keta(i))
+                    startn = front \ 2
+                    j = startn - 1
+                    If ficchiflag(startn) = True Then
+                        If front Mod 2 = 1 Then
+                            saihu_c(front - 1) = saihu_c(front - 1) + optimize_c(front - 1)
+                            optimize_c(front - 1) = 0
+                        Else
+                        End If
+                    End If
+                    For j = startn - 1 To maxficchi Step -1
+                        shokyo(j)
+                    Next j
+                    Exit Sub
+                End If
+            Next i
+        End If
+    End Sub
+    Private Sub shokyo(ByVal n As Integer)
+        saihu_c(2 * n) += optimize_c(2 * n)
+        optimize_c(2 * n) = 0
+        saihu_c(2 * n + 1) += optimize_c(2 * n + 1)
+        optimize_c(2 * n + 1) = 0
+        If kari5(n) > 0 Then
+            saihu_c(2 * n - 1) = saihu_c(2 * n - 1) + kari5(n)
+            optimize_c(2 * n - 1) = optimize_c(2 * n - 1) - kari5(n)
+        End If
+    End Sub
+    ''' <summary>
+    ''' For a digit under 5, one 5-coin of the same power overpays it. For 5 or more, two 5-coins
+    ''' make a unit of the next power. Otherwise it takes the first 1- or 5-coin of a higher power
+    ''' up to 4. Returns the index taken, or 0 if none.
+    ''' </summary>
+    Private Function zoka(ByVal i As Integer, ByVal nketa As Integer) As Integer
+        Dim j As Integer
+        j = i
+
+        If nketa < 5 Then
+            If saihu_c(2 * j + 1) > 0 Then
+                saihu_c(2 * j + 1) -= 1
+                optimize_c(2 * j + 1) += 1
+                zoka = 2 * j + 1
+            Else
+                GoTo lb1
+            End If
+        Else
+            If saihu_c(2 * j + 1) >= 2 Then
+                saihu_c(2 * j + 1) -= 2
+                optimize_c(2 * j + 1) += 2
+                zoka = 2 * j + 1
+            Else
+                GoTo lb1
+            End If
+        End If
+
+        Exit Function
+lb1:
+
+        For j = i + 1 To 4
+            If saihu_c(2 * j) > 0 Then
+                saihu_c(2 * j) -= 1
+                optimize_c(2 * j) += 1
+                zoka = 2 * j
+                Exit Function
+            ElseIf saihu_c(2 * j + 1) > 0 Then
+                saihu_c(2 * j + 1) -= 1
+                optimize_c(2 * j + 1) += 1
+                zoka = 2 * j + 1
+                Exit Function
+            End If
+        Next j
+    End Function
+    ''' <summary>
+    ''' Tries to pay digit nketa exactly at power n, using the 5-coin, 1-coins, and pairs of power
+    ''' n-1 5-coins. On False nothing is changed. For example, digit 8 at tens with one 50, one 10
+    ''' and four 5s: 5+1+4\2=8, so it takes all of them and sets kari5(1)=4.
+    ''' </summary>
+    Private Function ficchi(ByVal n As Integer, ByVal nketa As Integer) As Boolean
+        Dim i As Integer
+        If nketa >= 5 Then
+            If saihu_c(2 * n + 1) > 0 Then
+                i = 5 + saihu_c(2 * n)
+                If nketa <= i Then
+                    saihu_c(2 * n + 1) -= 1
+                    saihu_c(2 * n) -= nketa - 5
+                    optimize_c(2 * n + 1) += 1
+                    optimize_c(2 * n) += nketa - 5
+                    Return True
+                End If
+                If n > 0 Then
+                    i = 5 + saihu_c(2 * n) + (saihu_c(2 * n - 1) \ 2)
+                    If nketa <= i Then
+                        saihu_c(2 * n + 1) -= 1
+                        ' These lines read saihu_c(2 * n) before it is zeroed, so keep this order.
+                        saihu_c(2 * n - 1) -= (nketa - 5 - saihu_c(2 * n)) * 2
+                        optimize_c(2 * n + 1) += 1
+                        optimize_c(2 * n) += saihu_c(2 * n)
+                        optimize_c(2 * n - 1) += (nketa - 5 - saihu_c(2 * n)) * 2
+                        kari5(n) = (nketa - 5 - saihu_c(2 * n)) * 2
+                        saihu_c(2 * n) = 0
+                        Return True
+                    End If
+                End If
+            Else
+                If n > 0 Then
+                    i = saihu_c(2 * n) + (saihu_c(2 * n - 1) \ 2)
+                    If nketa <= i Then
+                        saihu_c(2 * n - 1) -= (nketa - saihu_c(2 * n)) * 2
+                        optimize_c(2 * n) += saihu_c(2 * n)
+                        optimize_c(2 * n - 1) += (nketa - saihu_c(2 * n)) * 2
+                        kari5(n) = (nketa - saihu_c(2 * n)) * 2
+                        saihu_c(2 * n) = 0
+                        Return True
+                    End If
+                End If
+            End If
+        Else
+            i = saihu_c(2 * n)
+            If nketa <= i Then
+                saihu_c(2 * n) -= nketa
+                optimize_c(2 * n) += nketa
+                Return True
+            End If
+            If n > 0 Then
+                i = saihu_c(2 * n) + (saihu_c(2 * n - 1) \ 2)
+                If nketa <= i Then
+                    saihu_c(2 * n - 1) -= (nketa - saihu_c(2 * n)) * 2
+                    optimize_c(2 * n) += saihu_c(2 * n)
+                    optimize_c(2 * n - 1) += (nketa - saihu_c(2 * n)) * 2
+                    kari5(n) = (nketa - saihu_c(2 * n)) * 2
+                    saihu_c(2 * n) = 0
+                    Return True
+                End If
+            End If
+        End If
+        Return False
+    End Function
+End Class
