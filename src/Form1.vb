@@ -77,9 +77,9 @@ Public Class Form1
                         ' 450 characters, lines go at 1100 and 1110, and the last 50 at 1120.
                         While Len(kai) > i2
 
-                            ob.DrawString(Left(kai, i2), ft1, br, 5, sty + 10 * count)
+                            ob.DrawString(VB.Left(kai, i2), ft1, br, 5, sty + 10 * count)
 
-                            kai = Right(kai, Len(kai) - i2)
+                            kai = VB.Right(kai, Len(kai) - i2)
 
                             count = count + 1
                         End While
@@ -119,7 +119,7 @@ Public Class Form1
 
 
                 log = My.Computer.FileSystem.GetName(fn)
-                ComboBox13.Items.Add(Left(log, Len(log) - 4))
+                ComboBox13.Items.Add(VB.Left(log, Len(log) - 4))
 
 
             Next
@@ -246,97 +246,97 @@ Public Class Form1
 
             ' When no vbCr is left, p1 is 0 and Left gets -1, which throws. Fields read before
             ' that point keep their new values and the rest keep their old ones.
-            ComboBox1.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox1.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox2.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox2.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox3.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox3.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox4.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox4.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox5.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox5.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox6.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox6.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox7.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox7.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox8.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox8.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox9.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox9.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox10.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox10.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox11.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox11.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox12.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox12.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
             ' The stored text comes from Boolean.ToString and is converted back to a Boolean on
             ' assignment.
-            CheckBox2.Checked = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            CheckBox2.Checked = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            CheckBox3.Checked = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            CheckBox3.Checked = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            CheckBox4.Checked = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            CheckBox4.Checked = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox14.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox14.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox15.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox15.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox16.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox16.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox17.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox17.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox18.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox18.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox19.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox19.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox20.Text = Left(log, p1 - 1)
-            log = Right(log, Len(log) - p1)
+            ComboBox20.Text = VB.Left(log, p1 - 1)
+            log = VB.Right(log, Len(log) - p1)
             p1 = InStr(log, vbCr)
 
-            ComboBox21.Text = Left(log, p1 - 1)
+            ComboBox21.Text = VB.Left(log, p1 - 1)
 
 
         Catch ex As Exception

@@ -194,6 +194,7 @@ Public Class Form2
             ComboBox3.Text = VB.Left(fdata, i - 1)
             fdata = VB.Right(fdata, Len(fdata) - i)
 
+            i = InStr(fdata, vbCr)
             ComboBox4.Text = VB.Left(fdata, i - 1)
             fdata = VB.Right(fdata, Len(fdata) - i)
 

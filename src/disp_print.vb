@@ -17,7 +17,14 @@ Public Class disp_print
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' Scale 1.8 here against 1 on screen; one page only, as HasMorePages stays unset.
-        F2.disp(F2, e.Graphics, 1.8)
+        ' Mono's printer Graphics puts text in points but lines in 1/100 inch, so the page is
+        ' drawn in 1/100 inch on a bitmap of 300 dots an inch, and the bitmap is printed.
+        Dim page As New Bitmap(e.PageBounds.Width * 3, e.PageBounds.Height * 3)
+        page.SetResolution(100, 100)
+        Dim g As Graphics = Graphics.FromImage(page)
+        g.ScaleTransform(3, 3)
+        F2.disp(F2, g, 1.8)
+        e.Graphics.DrawImage(page, e.PageBounds)
 
     End Sub
 

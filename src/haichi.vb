@@ -11,7 +11,7 @@ Public Class haichi
         m_retu = mretu
     End Sub
 
-    Public Function naraberu(ByVal ob2, ByVal ob, ByVal bai, ByRef kaito() As String, ByVal tflg) As Boolean
+    Public Function naraberu(ByVal ob2 As Object, ByVal ob As Object, ByVal bai As Object, ByRef kaito() As String, ByVal tflg As Object) As Boolean
         Dim i As Integer
         Dim j As Integer
 

@@ -211,6 +211,45 @@ Partial Public Class mondai
         End If
 
     End Sub
+    ''' <summary>
+    ''' Shows the wallet that moneyrnd filled and returns its total in yen. It is laid out in
+    ''' waku's units right of the price tag, a row each for the notes from 10000 yen down, then
+    ''' two kinds of coin a row from 500 yen down: picset scales it by 1.2 onto the main window's
+    ''' picture boxes, and a sheet draws it into the cell as it is.
+    ''' </summary>
+    Private Function moneydp(ByVal ob2 As Object, ByVal ob As Object, ByVal bai As Object, ByVal nedan As Integer) As Integer
+        Dim i, j, k As Integer
+        Dim g As Single = m_waku.Height / 9
+        Dim r As Rectangle
+        Dim p As PictureBox
+
+        moneydp = 0
+        r.Height = g * 3 / 4
+        For k = 0 To 8
+            moneydp = moneydp + osaihu_c(k) * kigaku_cal(k)
+            For j = 0 To 3
+                If k > 5 Then
+                    ' A note is twice as wide as a coin.
+                    i = 8 - k
+                    r.Width = g * 7 / 4
+                    r.X = m_waku.X + m_waku.Width / 3 + j * g * 2
+                    r.Y = m_waku.Y + r.Height + i * g
+                Else
+                    i = 5 - k
+                    r.Width = r.Height
+                    r.X = m_waku.X + m_waku.Width / 3 + (4 * (i Mod 2) + j) * g
+                    r.Y = m_waku.Y + r.Height + (3 + i \ 2) * g
+                End If
+                If dispflag Then
+                    If k > 5 Then p = pic2(i, j) Else p = pic(i, j)
+                    picset(p, r)
+                    p.Visible = j < osaihu_c(k)
+                ElseIf j < osaihu_c(k) Then
+                    If k > 5 Then ob.DrawImage(ob2.ImageList2.Images(i), r) Else ob.DrawImage(ob2.ImageList1.Images(i), r)
+                End If
+            Next j
+        Next k
+    End Function
     Private Sub picset(ByRef pic As PictureBox, ByVal waku As Rectangle)
 
         Dim zz As Single = 1.2
