@@ -25,6 +25,8 @@ Public Class disp_print
         g.ScaleTransform(3, 3)
         F2.disp(F2, g, 1.8)
         e.Graphics.DrawImage(page, e.PageBounds)
+        g.Dispose()
+        page.Dispose()
 
     End Sub
 
