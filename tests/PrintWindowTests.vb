@@ -78,7 +78,7 @@ Public Class PrintWindowTests
     ''' <summary>As printed by the default printer, CUPS-PDF, into ~/PDF, then read at 100 dots an inch.</summary>
     <Fact>
     Public Sub Print_PrintsOnePageAtScale18WithTheAnswerKey()
-        Dim out = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim out = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim before = If(IO.Directory.Exists(out), IO.Directory.GetFiles(out, "*.pdf"), New String() {})
         Using f = PrintWindow()
             Assert.Equal({"Print"}, Dialogs(Sub() f.Button2.PerformClick()))
