@@ -32,6 +32,13 @@ Public Class SettingsTests
         f.CheckBox4.Checked = CBool(values(14))
     End Sub
 
+    ''' <summary>Types name, sets the fields and presses 登録.</summary>
+    Private Shared Sub Save(ByVal f As Object, ByVal name As String, ByVal values() As String)
+        f.ComboBox13.Text = name
+        Fill(f, values)
+        CType(f.Controls.Find("Button4", True)(0), Button).PerformClick()
+    End Sub
+
     Private Shared ReadOnly Saved() As String = {"1", "3", "2", "0", "4", "1", "3", "2", "0", "1", "4", "2", "False", "True", "False", "1", "2", "3", "4", "5", "6", "7", "8"}
 
     <Fact>
@@ -40,9 +47,7 @@ Public Class SettingsTests
             f.Button3.PerformClick()
             Raise(f.ComboBox13, "OnKeyDown", New KeyEventArgs(Keys.A))
             Assert.True(f.Button4.Visible)
-            f.ComboBox13.Text = "level1"
-            Fill(f, Saved)
-            f.Button4.PerformClick()
+            Save(f, "level1", Saved)
             Assert.False(f.Button4.Visible)
             Assert.Equal(String.Join(vbCr, Saved) & vbCr, File.ReadAllText("level1.dat"))
 
@@ -58,9 +63,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub BothWindows_LoadWhatTheOtherSaved()
         Using main = MainWindow(), sheet = PrintWindow()
-            sheet.ComboBox13.Text = "from-print"
-            Fill(sheet, Saved)
-            sheet.Button4.PerformClick()
+            Save(sheet, "from-print", Saved)
             main.ComboBox13.Text = "from-print"
             Assert.Equal(Saved, Fields(main))
 
@@ -81,9 +84,7 @@ Public Class SettingsTests
         Dim values = CType(Saved.Clone(), String())
         values(2) = ""
         Using sheet = PrintWindow(), main = MainWindow()
-            sheet.ComboBox13.Text = "empty"
-            Fill(sheet, values)
-            sheet.Button4.PerformClick()
+            Save(sheet, "empty", values)
             main.ComboBox13.Text = "empty"
             Assert.Equal(values, Fields(main))
         End Using
