@@ -20,13 +20,7 @@ Public Class PrintWindowTests
                     Assert.True(Dark(page, cell.Left - 10, cell.Top + 50))
                     Assert.True(Dark(page, cell.Right + 10, cell.Top + 50))
                     Assert.Equal(Placeholder, page.GetPixel(cell.X + 20, cell.Y + 15).ToArgb())
-                    Dim wallet = 0
-                    For x = cell.X + 45 To cell.Right - 1
-                        For y = cell.Y To cell.Bottom - 1
-                            If page.GetPixel(x, y).ToArgb() = Placeholder Then wallet += 1
-                        Next
-                    Next
-                    Assert.True(wallet > 0)
+                    Assert.True(Pictures(page, New Rectangle(cell.X + 45, cell.Y, 105, 100)) > 0)
                 Next
             Next
         End Using
