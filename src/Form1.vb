@@ -32,7 +32,7 @@ Public Class Form1
         Dim count As Integer
 
         count = 0
-        ' Each try clears the canvas and draws a fresh layout. After 30 failed tries it asks for
+        ' Each try clears the canvas and draws a fresh layout. After 31 failed tries it asks for
         ' other settings and leaves the last try on the canvas.
         Do
             ob.Clear(Color.White)
@@ -45,7 +45,7 @@ Public Class Form1
             utu = zongen.naraberu(ob2, ob, bai, zyoutai, CheckBox4.Checked)
             count = count + 1
 
-            If count > 30 Then
+            If count > 30 And utu = False Then
                 MsgBox("設定をかえてください")
                 Exit Do
             Else
@@ -64,6 +64,7 @@ Public Class Form1
                             Next
 
                         Next
+                        ft1.Dispose()
                         ft1 = New System.Drawing.Font("MS 明朝", CInt(8 * bai * 0.4))
 
                         '/////////////////////////////////////////////////////////////////
@@ -92,6 +93,9 @@ Public Class Form1
                 End If
             End If
         Loop
+        br.Dispose()
+        ft.Dispose()
+        ft1.Dispose()
 
 
     End Sub

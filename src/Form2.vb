@@ -23,10 +23,12 @@ Public Class Form2
         ' with at most 81 calls before asking the user to change the settings.
         Do
             ' Window is also the form's BackColor, so the cleared area matches the form.
-            PictureBox1.CreateGraphics.Clear(System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Window))
-            retryflg = mon.gazoload(f3, PictureBox1.CreateGraphics, change, CheckBox4.Checked)
+            Dim g As Graphics = PictureBox1.CreateGraphics
+            g.Clear(System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Window))
+            retryflg = mon.gazoload(f3, g, change, CheckBox4.Checked)
+            g.Dispose()
             i = i + 1
-            If i > 80 Then
+            If i > 80 And retryflg = False Then
                 MsgBox("設定やりなおし")
                 Exit Do
             End If

@@ -32,7 +32,9 @@ Public Class disp_print
 
     Public Sub picturebox_disp()
         ' CreateGraphics output is lost when the panel repaints.
-        F2.disp(F2, PictureBox1.CreateGraphics, 1)
+        Dim g As Graphics = PictureBox1.CreateGraphics
+        F2.disp(F2, g, 1)
+        g.Dispose()
 
     End Sub
 

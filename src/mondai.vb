@@ -165,6 +165,9 @@ Partial Public Class mondai
         Else
             gazoload = False
         End If
+        brush_fo.Dispose()
+        fon.Dispose()
+        pen1.Dispose()
 
     End Function
     Private Sub moneyrnd(ByVal ob2 As Object, ByVal tflg As Object)
