@@ -10,6 +10,8 @@ Public Class Form2
     End Sub
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+        ' Closing the print window disposes it, so the next click makes a new one.
+        If F2.IsDisposed Then F2 = New Form1
         F2.Show()
     End Sub
     'つぎへ　ボタン

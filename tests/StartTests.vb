@@ -31,6 +31,9 @@ Public Class StartTests
             f.MenuItem2.PerformClick()
             Assert.True(kaipoj1.F2.Visible)
             Assert.Equal("買い物支払い練習　プリント作成", kaipoj1.F2.Text)
+            kaipoj1.F2.Close()
+            f.MenuItem2.PerformClick()
+            Assert.True(kaipoj1.F2.Visible)
             kaipoj1.F2.Hide()
         End Using
     End Sub
