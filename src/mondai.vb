@@ -232,7 +232,7 @@ Partial Public Class mondai
             moneydp = moneydp + osaihu_c(k) * kigaku_cal(k)
             For j = 0 To 3
                 If k > 5 Then
-                    ' A note is twice as wide as a coin.
+                    ' A note takes twice a coin's room in its row.
                     i = 8 - k
                     r.Width = g * 7 / 4
                     r.X = m_waku.X + m_waku.Width / 3 + j * g * 2
