@@ -9,7 +9,7 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        F2 = Me
+        printForm = Me
 
     End Sub
     ''' <summary>

@@ -11,8 +11,8 @@ Public Class Form2
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         ' Closing the print window disposes it, so the next click makes a new one.
-        If F2.IsDisposed Then F2 = New Form1
-        F2.Show()
+        If printForm.IsDisposed Then printForm = New Form1
+        printForm.Show()
     End Sub
     'つぎへ　ボタン
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -27,7 +27,7 @@ Public Class Form2
             ' Window is also the form's BackColor, so the cleared area matches the form.
             Dim g As Graphics = PictureBox1.CreateGraphics
             g.Clear(System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Window))
-            retryflg = mon.gazoload(f3, g, change, CheckBox4.Checked)
+            retryflg = mon.gazoload(mainForm, g, change, CheckBox4.Checked)
             g.Dispose()
             i = i + 1
             If i > 80 And retryflg = False Then
@@ -40,9 +40,9 @@ Public Class Form2
     ' 起動
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim x As Rectangle
-        ' f3 must point at this form before mondai is built, because Button1 passes f3 to
+        ' mainForm must point at this form before mondai is built, because Button1 passes it to
         ' gazoload.
-        f3 = Me
+        mainForm = Me
         x.Height = 480
         x.Width = 600
         mon = New mondai(Me, x, Me.PictureBox1)

@@ -1,9 +1,9 @@
 Module Module1
     ''' <summary>
-    ''' Single shared instances; disp_print draws and prints from F2.
+    ''' Single shared instances; disp_print draws and prints from printForm.
     ''' </summary>
-    Public F2 As New Form1
+    Public printForm As New Form1
 
-    Public f3 As New Form2
+    Public mainForm As New Form2
 
 End Module

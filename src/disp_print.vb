@@ -23,7 +23,7 @@ Public Class disp_print
         page.SetResolution(100, 100)
         Dim g As Graphics = Graphics.FromImage(page)
         g.ScaleTransform(3, 3)
-        F2.disp(F2, g, 1.8)
+        printForm.disp(printForm, g, 1.8)
         e.Graphics.DrawImage(page, e.PageBounds)
         g.Dispose()
         page.Dispose()
@@ -33,7 +33,7 @@ Public Class disp_print
     Public Sub picturebox_disp()
         ' CreateGraphics output is lost when the panel repaints.
         Dim g As Graphics = PictureBox1.CreateGraphics
-        F2.disp(F2, g, 1)
+        printForm.disp(printForm, g, 1)
         g.Dispose()
 
     End Sub

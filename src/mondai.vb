@@ -144,7 +144,7 @@ Partial Public Class mondai
         nedan = grx1 + grx2 * 10 + grx3 * 100 + grx4 * 1000
 
         If dispflag Then
-            f3.LNEDAN.Text = Str(nedan) & "円"
+            mainForm.LNEDAN.Text = Str(nedan) & "円"
         Else
             ob.drawrectangle(pen1, gzr)
 

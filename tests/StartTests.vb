@@ -20,21 +20,21 @@ Public Class StartTests
         RemoveHandler Application.Idle, look
 
         Assert.IsType(Of kaipoj1.Form2)(main)
-        Assert.Same(main, kaipoj1.f3)
+        Assert.Same(main, kaipoj1.mainForm)
         Assert.Equal(6 * 4 + 3 * 4, wallet)
     End Sub
 
     <Fact>
     Public Sub PrintMenu_OpensThePrintWindow()
-        kaipoj1.F2 = New kaipoj1.Form1
+        kaipoj1.printForm = New kaipoj1.Form1
         Using f = MainWindow()
             f.MenuItem2.PerformClick()
-            Assert.True(kaipoj1.F2.Visible)
-            Assert.Equal("買い物支払い練習　プリント作成", kaipoj1.F2.Text)
-            kaipoj1.F2.Close()
+            Assert.True(kaipoj1.printForm.Visible)
+            Assert.Equal("買い物支払い練習　プリント作成", kaipoj1.printForm.Text)
+            kaipoj1.printForm.Close()
             f.MenuItem2.PerformClick()
-            Assert.True(kaipoj1.F2.Visible)
-            kaipoj1.F2.Hide()
+            Assert.True(kaipoj1.printForm.Visible)
+            kaipoj1.printForm.Hide()
         End Using
     End Sub
 
