@@ -19,11 +19,11 @@ Public Class Form1
     Public Sub disp(ByVal ob2 As Object, _
                     ByVal ob As Object, _
                     ByVal bai As Object)
-        Dim zongen As haichi
+        Dim layout As haichi
         Dim br As New System.Drawing.SolidBrush(Color.Black)
         Dim ft As New System.Drawing.Font("MS 明朝", CInt(8 * bai))
         Dim ft1 As New System.Drawing.Font("MS 明朝", CInt(6 * bai))
-        Dim zyoutai(50) As String
+        Dim kaito(50) As String
         Dim kai As String
         Dim i1 As Integer
         Dim i As Integer
@@ -38,28 +38,27 @@ Public Class Form1
             ob.Clear(Color.White)
             ob.DrawString("お店に、はらうお金を鉛筆で塗ろう   ", ft, br, 5, 5)
             ob.DrawString("[" + ob2.combobox13.text + "]", ft1, br, 350, 5)
-            Dim utu As Boolean
-            zongen = New haichi(2, 4)
+            Dim ok As Boolean
+            layout = New haichi(2, 4)
             ' A False result means this layout is rejected and the loop tries again. CheckBox4
             ' ("おつりあり") is passed through as the change option.
-            utu = zongen.naraberu(ob2, ob, bai, zyoutai, CheckBox4.Checked)
+            ok = layout.naraberu(ob2, ob, bai, kaito, CheckBox4.Checked)
             count = count + 1
 
-            If count > 30 And utu = False Then
+            If count > 30 And ok = False Then
                 MsgBox("設定をかえてください")
                 Exit Do
             Else
-                If utu = False Then
-                Else
+                If ok Then
                     '////////////////////////////////////////解答をいれる
                     If CheckBox3.Checked = True Then
                         kai = ""
-                        ' Reads zyoutai(0) to zyoutai(7), one answer per cell of the 2 by 4
+                        ' Reads kaito(0) to kaito(7), one answer per cell of the 2 by 4
                         ' layout, numbered 1 to 8. Str puts a leading space before positive
                         ' numbers, giving "< 1>".
                         For i1 = 0 To 3
                             For i = 0 To 1
-                                kai = kai & "<" & Str(i + i1 * 2 + 1) & ">" & zyoutai(i + i1 * 2) & "  "
+                                kai = kai & "<" & Str(i + i1 * 2 + 1) & ">" & kaito(i + i1 * 2) & "  "
 
                             Next
 
@@ -110,7 +109,7 @@ Public Class Form1
     End Sub
 
     Private Sub ComboBox13_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox13.DropDown
-        Dim log As String
+        Dim fname As String
         ' Lists the settings files in the current directory without their 4-character ".dat"
         ' extension. Any error leaves the list empty.
         ComboBox13.Items.Clear()
@@ -122,8 +121,8 @@ Public Class Form1
                "*.dat")
 
 
-                log = My.Computer.FileSystem.GetName(fn)
-                ComboBox13.Items.Add(VB.Left(log, Len(log) - 4))
+                fname = My.Computer.FileSystem.GetName(fn)
+                ComboBox13.Items.Add(VB.Left(fname, Len(fname) - 4))
 
 
             Next
@@ -242,105 +241,105 @@ Public Class Form1
     Private Sub ComboBox13_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox13.TextChanged
         Dim p1 As Integer
         Try
-            Dim log As String
+            Dim fdata As String
             ' Runs on every text change, including keystrokes. A name with no matching file
             ' throws, and the Catch leaves all controls unchanged.
-            log = My.Computer.FileSystem.ReadAllText(ComboBox13.Text & ".dat")
-            p1 = InStr(log, vbCr)
+            fdata = My.Computer.FileSystem.ReadAllText(ComboBox13.Text & ".dat")
+            p1 = InStr(fdata, vbCr)
 
             ' When no vbCr is left, p1 is 0 and Left gets -1, which throws. Fields read before
             ' that point keep their new values and the rest keep their old ones.
-            ComboBox1.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox1.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox2.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox2.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox3.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox3.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox4.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox4.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox5.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox5.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox6.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox6.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox7.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox7.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox8.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox8.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox9.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox9.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox10.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox10.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox11.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox11.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox12.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox12.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
             ' The stored text comes from Boolean.ToString and is converted back to a Boolean on
             ' assignment.
-            CheckBox2.Checked = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            CheckBox2.Checked = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            CheckBox3.Checked = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            CheckBox3.Checked = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            CheckBox4.Checked = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            CheckBox4.Checked = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox14.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox14.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox15.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox15.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox16.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox16.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox17.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox17.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox18.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox18.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox19.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox19.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox20.Text = VB.Left(log, p1 - 1)
-            log = VB.Right(log, Len(log) - p1)
-            p1 = InStr(log, vbCr)
+            ComboBox20.Text = VB.Left(fdata, p1 - 1)
+            fdata = VB.Right(fdata, Len(fdata) - p1)
+            p1 = InStr(fdata, vbCr)
 
-            ComboBox21.Text = VB.Left(log, p1 - 1)
+            ComboBox21.Text = VB.Left(fdata, p1 - 1)
 
 
         Catch ex As Exception

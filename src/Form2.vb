@@ -17,9 +17,9 @@ Public Class Form2
     'つぎへ　ボタン
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim i As Integer
-        Dim change As Single
-        Dim retryflg As Boolean
-        change = 4
+        Dim bai As Single
+        Dim ok As Boolean
+        bai = 4
         i = 0
         ' Each try clears the picture and draws again. It retries while gazoload returns False,
         ' with at most 81 calls before asking the user to change the settings.
@@ -27,14 +27,14 @@ Public Class Form2
             ' Window is also the form's BackColor, so the cleared area matches the form.
             Dim g As Graphics = PictureBox1.CreateGraphics
             g.Clear(System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Window))
-            retryflg = mon.gazoload(mainForm, g, change, CheckBox4.Checked)
+            ok = mon.gazoload(mainForm, g, bai, CheckBox4.Checked)
             g.Dispose()
             i = i + 1
-            If i > 80 And retryflg = False Then
+            If i > 80 And ok = False Then
                 MsgBox("設定やりなおし")
                 Exit Do
             End If
-        Loop While retryflg = False
+        Loop While ok = False
         Me.Text = "お金のはらい方を練習しよう  [" & ComboBox13.Text & "]"
     End Sub
     ' 起動
