@@ -13,11 +13,11 @@ Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' Draws one sheet onto ob, scaling both fonts by bai. ob and ob2 are late bound, so ob2 must
-    ''' expose combobox13 and ob must support Clear and DrawString.
+    ''' Draws one sheet onto canvas, scaling both fonts by bai. canvas and frm are late bound, so
+    ''' frm must expose combobox13 and canvas must support Clear and DrawString.
     ''' </summary>
-    Public Sub disp(ByVal ob2 As Object, _
-                    ByVal ob As Object, _
+    Public Sub disp(ByVal frm As Object, _
+                    ByVal canvas As Object, _
                     ByVal bai As Object)
         Dim layout As haichi
         Dim br As New System.Drawing.SolidBrush(Color.Black)
@@ -35,14 +35,14 @@ Public Class Form1
         ' Each try clears the canvas and draws a fresh layout. After 31 failed tries it asks for
         ' other settings and leaves the last try on the canvas.
         Do
-            ob.Clear(Color.White)
-            ob.DrawString("お店に、はらうお金を鉛筆で塗ろう   ", ft, br, 5, 5)
-            ob.DrawString("[" + ob2.combobox13.text + "]", ft1, br, 350, 5)
+            canvas.Clear(Color.White)
+            canvas.DrawString("お店に、はらうお金を鉛筆で塗ろう   ", ft, br, 5, 5)
+            canvas.DrawString("[" + frm.combobox13.text + "]", ft1, br, 350, 5)
             Dim ok As Boolean
             layout = New haichi(2, 4)
             ' A False result means this layout is rejected and the loop tries again. CheckBox4
             ' ("おつりあり") is passed through as the change option.
-            ok = layout.naraberu(ob2, ob, bai, kaito, CheckBox4.Checked)
+            ok = layout.naraberu(frm, canvas, bai, kaito, CheckBox4.Checked)
             count = count + 1
 
             If count > 30 And ok = False Then
@@ -77,7 +77,7 @@ Public Class Form1
                         ' 450 characters, lines go at 1100 and 1110, and the last 50 at 1120.
                         While Len(kai) > i2
 
-                            ob.DrawString(VB.Left(kai, i2), ft1, br, 5, sty + 10 * count)
+                            canvas.DrawString(VB.Left(kai, i2), ft1, br, 5, sty + 10 * count)
 
                             kai = VB.Right(kai, Len(kai) - i2)
 
@@ -85,7 +85,7 @@ Public Class Form1
                         End While
 
 
-                        ob.DrawString(kai, ft1, br, 5, sty + 10 * count)
+                        canvas.DrawString(kai, ft1, br, 5, sty + 10 * count)
 
                     End If
                     Exit Do

@@ -288,7 +288,7 @@ Public Class Form2
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Dim ds As Single = 3.2
+        Dim shrink As Single = 3.2
         Dim x As Integer
         Dim y As Integer
         ' UBound of a 2D array gives the upper bound of the first dimension. This loop stops one
@@ -299,10 +299,10 @@ Public Class Form2
                 ' by 3.2, 40 becomes 128, so a second click leaves it alone. Top becomes
                 ' Top*3.2-480, so 200 gives 160. Left 50 gives 160.
                 If mon.pic(x, y).Height <= 40 Then
-                    mon.pic(x, y).Height = CInt(mon.pic(x, y).Height * ds)
-                    mon.pic(x, y).Width = CInt(mon.pic(x, y).Width * ds)
-                    mon.pic(x, y).Top = CInt(mon.pic(x, y).Top * ds - 150 * ds)
-                    mon.pic(x, y).Left = CInt(mon.pic(x, y).Left * ds)
+                    mon.pic(x, y).Height = CInt(mon.pic(x, y).Height * shrink)
+                    mon.pic(x, y).Width = CInt(mon.pic(x, y).Width * shrink)
+                    mon.pic(x, y).Top = CInt(mon.pic(x, y).Top * shrink - 150 * shrink)
+                    mon.pic(x, y).Left = CInt(mon.pic(x, y).Left * shrink)
                 End If
             Next
         Next
@@ -310,10 +310,10 @@ Public Class Form2
         For x = 0 To UBound(mon.pic2) - 1
             For y = 0 To 3
                 If mon.pic2(x, y).Height <= 40 Then
-                    mon.pic2(x, y).Height = CInt(mon.pic2(x, y).Height * ds)
-                    mon.pic2(x, y).Width = CInt(mon.pic2(x, y).Width * ds)
-                    mon.pic2(x, y).Top = CInt(mon.pic2(x, y).Top * ds - 150 * ds)
-                    mon.pic2(x, y).Left = CInt(mon.pic2(x, y).Left * ds)
+                    mon.pic2(x, y).Height = CInt(mon.pic2(x, y).Height * shrink)
+                    mon.pic2(x, y).Width = CInt(mon.pic2(x, y).Width * shrink)
+                    mon.pic2(x, y).Top = CInt(mon.pic2(x, y).Top * shrink - 150 * shrink)
+                    mon.pic2(x, y).Left = CInt(mon.pic2(x, y).Left * shrink)
                 End If
             Next
         Next

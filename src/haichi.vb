@@ -11,7 +11,7 @@ Public Class haichi
         m_retu = mretu
     End Sub
 
-    Public Function naraberu(ByVal ob2 As Object, ByVal ob As Object, ByVal bai As Object, ByRef kaito() As String, ByVal tflg As Object) As Boolean
+    Public Function naraberu(ByVal frm As Object, ByVal canvas As Object, ByVal bai As Object, ByRef kaito() As String, ByVal tflg As Object) As Boolean
         Dim i As Integer
         Dim j As Integer
 
@@ -33,9 +33,9 @@ Public Class haichi
                 r.X = (i * 200 + 30) * bai
                 r.Y = (j * 150 + 30) * bai
 
-                c(j + i * m_retu) = New mondai(ob2, r)
+                c(j + i * m_retu) = New mondai(frm, r)
 
-                flg = c(j + i * m_retu).gazoload(ob2, ob, bai, tflg)
+                flg = c(j + i * m_retu).gazoload(frm, canvas, bai, tflg)
                 If flg = False Then
                     naraberu = False
                 End If

@@ -21,7 +21,7 @@ Partial Public Class mondai
     Public pi As PictureBox
     Public pic2(3, 4) As PictureBox
 
-    Sub New(ByVal ob2 As Object, ByVal waku As Rectangle, ByRef picturebox1 As PictureBox)
+    Sub New(ByVal frm As Object, ByVal waku As Rectangle, ByRef picturebox1 As PictureBox)
 
         Dim ii As Integer
 
@@ -37,7 +37,7 @@ Partial Public Class mondai
                 pic(i, ii).Visible = False
                 pic(i, ii).SizeMode = PictureBoxSizeMode.StretchImage
                 pic(i, ii).Tag = i
-                pic(i, ii).Image = ob2.ImageList1.Images(i)
+                pic(i, ii).Image = frm.ImageList1.Images(i)
                 picturebox1.Controls.Add(pic(i, ii))
                 AddHandler pic(i, ii).Click, AddressOf mixedcontrols_click
             Next ii
@@ -48,14 +48,14 @@ Partial Public Class mondai
                 pic2(i, ii).Visible = False
                 pic2(i, ii).SizeMode = PictureBoxSizeMode.StretchImage
                 pic2(i, ii).Tag = i
-                pic2(i, ii).Image = ob2.ImageList2.Images(i)
+                pic2(i, ii).Image = frm.ImageList2.Images(i)
                 picturebox1.Controls.Add(pic2(i, ii))
                 AddHandler pic2(i, ii).Click, AddressOf mixedcontrols_click
             Next ii
         Next i
 
     End Sub
-    Sub New(ByVal ob2 As Object, ByVal waku As Rectangle)
+    Sub New(ByVal frm As Object, ByVal waku As Rectangle)
         init(waku)
         dispflag = False
 
@@ -80,12 +80,12 @@ Partial Public Class mondai
     ''' <summary>
     ''' Maps a count-array index to its value: 0 gives 1, 5 gives 500, 6 gives 1000, 8 gives 10000.
     ''' </summary>
-    Public Function kigaku_cal(ByVal i As Integer) As Integer
+    Public Function kingaku_cal(ByVal i As Integer) As Integer
 
         If i <= 5 Then
-            kigaku_cal = kingaku(5 - i)
+            kingaku_cal = kingaku(5 - i)
         Else
-            kigaku_cal = kingaku2(8 - i)
+            kingaku_cal = kingaku2(8 - i)
         End If
     End Function
 
@@ -95,22 +95,22 @@ Partial Public Class mondai
     ''' </summary>
     Public Sub mixedcontrols_click(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        Dim ziku As Single = 3.2
+        Dim shrink As Single = 3.2
 
         If sender.height > 40 Then
-            sender.height = sender.height / ziku
-            sender.width = sender.width / ziku
-            sender.top = (sender.top / ziku) + 150
-            sender.left = (sender.left / ziku)
+            sender.height = sender.height / shrink
+            sender.width = sender.width / shrink
+            sender.top = (sender.top / shrink) + 150
+            sender.left = (sender.left / shrink)
         Else
-            sender.height = sender.height * ziku
-            sender.width = sender.width * ziku
-            sender.top = (sender.top * ziku) - (150 * ziku)
-            sender.left = (sender.left * ziku)
+            sender.height = sender.height * shrink
+            sender.width = sender.width * shrink
+            sender.top = (sender.top * shrink) - (150 * shrink)
+            sender.left = (sender.left * shrink)
         End If
 
     End Sub
-    Public Function gazoload(ByVal ob2 As Object, ByVal ob As Object, ByVal bai As Object, ByVal tflg As Object) As Boolean
+    Public Function gazoload(ByVal frm As Object, ByVal canvas As Object, ByVal bai As Object, ByVal tflg As Object) As Boolean
 
         Dim brush_fo As New SolidBrush(Color.Black)
         Dim fon As New Font("MS 明朝", 10)
@@ -136,28 +136,28 @@ Partial Public Class mondai
 
         ' Gives low to high inclusive, with both ends half as likely. For example, digits 3, 0, 5,
         ' 1 make a price of 1503.
-        grx1 = Int(ob2.ComboBox20.Text) + Int((Rnd() * (ob2.ComboBox21.Text - ob2.ComboBox20.Text)) + 0.5)
-        grx2 = Int(ob2.ComboBox18.Text) + Int((Rnd() * (ob2.ComboBox19.Text - ob2.ComboBox18.Text)) + 0.5)
-        grx3 = Int(ob2.ComboBox16.Text) + Int((Rnd() * (ob2.ComboBox17.Text - ob2.ComboBox16.Text)) + 0.5)
-        grx4 = Int(ob2.ComboBox14.Text) + Int((Rnd() * (ob2.ComboBox15.Text - ob2.ComboBox14.Text)) + 0.5)
+        grx1 = Int(frm.ComboBox20.Text) + Int((Rnd() * (frm.ComboBox21.Text - frm.ComboBox20.Text)) + 0.5)
+        grx2 = Int(frm.ComboBox18.Text) + Int((Rnd() * (frm.ComboBox19.Text - frm.ComboBox18.Text)) + 0.5)
+        grx3 = Int(frm.ComboBox16.Text) + Int((Rnd() * (frm.ComboBox17.Text - frm.ComboBox16.Text)) + 0.5)
+        grx4 = Int(frm.ComboBox14.Text) + Int((Rnd() * (frm.ComboBox15.Text - frm.ComboBox14.Text)) + 0.5)
 
         nedan = grx1 + grx2 * 10 + grx3 * 100 + grx4 * 1000
 
         If dispflag Then
             mainForm.LNEDAN.Text = Str(nedan) & "円"
         Else
-            ob.drawrectangle(pen1, gzr)
+            canvas.drawrectangle(pen1, gzr)
 
-            ob.DrawString(Str(nedan) & "円", fon, brush_fo, m_waku.X - 5 * bai, m_waku.Y + 30 * bai)
+            canvas.DrawString(Str(nedan) & "円", fon, brush_fo, m_waku.X - 5 * bai, m_waku.Y + 30 * bai)
         End If
 
 
-        ob.drawimage(ob2.ImageList2.Images(3), gzr0)
+        canvas.drawimage(frm.ImageList2.Images(3), gzr0)
 
-        moneyrnd(ob2, tflg)
+        moneyrnd(frm, tflg)
 
 
-        subete = moneydp(ob2, ob, bai, nedan)
+        subete = moneydp(frm, canvas, bai, nedan)
 
 
         If (subete >= nedan) Then
@@ -170,7 +170,7 @@ Partial Public Class mondai
         pen1.Dispose()
 
     End Function
-    Private Sub moneyrnd(ByVal ob2 As Object, ByVal tflg As Object)
+    Private Sub moneyrnd(ByVal frm As Object, ByVal tflg As Object)
 
         Dim i As Integer
 
@@ -185,14 +185,14 @@ Partial Public Class mondai
         If tflg = True Then
             ' For 1 yen ComboBox1 is the lower bound; from 5 yen up, the second box of each pair
             ' is.
-            osaihu_c(0) = Int(Rnd() * (Val(ob2.ComboBox2.Text) - Val(ob2.ComboBox1.Text)) + Val(ob2.ComboBox1.Text) + 0.5)
-            osaihu_c(1) = Int(Rnd() * (Val(ob2.ComboBox3.Text) - Val(ob2.ComboBox4.Text)) + Val(ob2.ComboBox4.Text) + 0.5)
-            osaihu_c(2) = Int(Rnd() * (Val(ob2.ComboBox5.Text) - Val(ob2.ComboBox6.Text)) + Val(ob2.ComboBox6.Text) + 0.5)
-            osaihu_c(3) = Int(Rnd() * (Val(ob2.ComboBox7.Text) - Val(ob2.ComboBox8.Text)) + Val(ob2.ComboBox8.Text) + 0.5)
-            osaihu_c(4) = Int(Rnd() * (Val(ob2.ComboBox9.Text) - Val(ob2.ComboBox10.Text)) + Val(ob2.ComboBox10.Text) + 0.5)
-            osaihu_c(5) = Int(Rnd() * (Val(ob2.ComboBox11.Text) - Val(ob2.ComboBox12.Text)) + Val(ob2.ComboBox12.Text) + 0.5)
+            osaihu_c(0) = Int(Rnd() * (Val(frm.ComboBox2.Text) - Val(frm.ComboBox1.Text)) + Val(frm.ComboBox1.Text) + 0.5)
+            osaihu_c(1) = Int(Rnd() * (Val(frm.ComboBox3.Text) - Val(frm.ComboBox4.Text)) + Val(frm.ComboBox4.Text) + 0.5)
+            osaihu_c(2) = Int(Rnd() * (Val(frm.ComboBox5.Text) - Val(frm.ComboBox6.Text)) + Val(frm.ComboBox6.Text) + 0.5)
+            osaihu_c(3) = Int(Rnd() * (Val(frm.ComboBox7.Text) - Val(frm.ComboBox8.Text)) + Val(frm.ComboBox8.Text) + 0.5)
+            osaihu_c(4) = Int(Rnd() * (Val(frm.ComboBox9.Text) - Val(frm.ComboBox10.Text)) + Val(frm.ComboBox10.Text) + 0.5)
+            osaihu_c(5) = Int(Rnd() * (Val(frm.ComboBox11.Text) - Val(frm.ComboBox12.Text)) + Val(frm.ComboBox12.Text) + 0.5)
 
-            If ob2.CheckBox2.Checked = True Then
+            If frm.CheckBox2.Checked = True Then
                 For i = 0 To 2
                     Dim x As Integer
                     ' Gives 0, 1 or 2 with chances 1/4, 1/2, 1/4. The notes stay 0 when the box is
@@ -220,7 +220,7 @@ Partial Public Class mondai
     ''' two kinds of coin a row from 500 yen down: picset scales it by 1.2 onto the main window's
     ''' picture boxes, and a sheet draws it into the cell as it is.
     ''' </summary>
-    Private Function moneydp(ByVal ob2 As Object, ByVal ob As Object, ByVal bai As Object, ByVal nedan As Integer) As Integer
+    Private Function moneydp(ByVal frm As Object, ByVal canvas As Object, ByVal bai As Object, ByVal nedan As Integer) As Integer
         Dim i, j, k As Integer
         Dim g As Single = m_waku.Height / 9
         Dim r As Rectangle
@@ -229,7 +229,7 @@ Partial Public Class mondai
         moneydp = 0
         r.Height = g * 3 / 4
         For k = 0 To 8
-            moneydp = moneydp + osaihu_c(k) * kigaku_cal(k)
+            moneydp = moneydp + osaihu_c(k) * kingaku_cal(k)
             For j = 0 To 3
                 If k > 5 Then
                     ' A note takes twice a coin's room in its row.
@@ -248,18 +248,18 @@ Partial Public Class mondai
                     picset(p, r)
                     p.Visible = j < osaihu_c(k)
                 ElseIf j < osaihu_c(k) Then
-                    If k > 5 Then ob.DrawImage(ob2.ImageList2.Images(i), r) Else ob.DrawImage(ob2.ImageList1.Images(i), r)
+                    If k > 5 Then canvas.DrawImage(frm.ImageList2.Images(i), r) Else canvas.DrawImage(frm.ImageList1.Images(i), r)
                 End If
             Next j
         Next k
     End Function
     Private Sub picset(ByRef pic As PictureBox, ByVal waku As Rectangle)
 
-        Dim zz As Single = 1.2
-        pic.Height = waku.Height * zz
-        pic.Width = waku.Width * zz
-        pic.Left = waku.Left * zz
-        pic.Top = waku.Top * zz
+        Dim bai As Single = 1.2
+        pic.Height = waku.Height * bai
+        pic.Width = waku.Width * bai
+        pic.Left = waku.Left * bai
+        pic.Top = waku.Top * bai
 
     End Sub
 
@@ -314,7 +314,7 @@ Partial Public Class mondai
         For i = 0 To 8
             If optimize_c(i) > 0 Then
                 ' Prepending while i rises lists the largest denomination first.
-                x = Str(kigaku_cal(i)) & "円:" & Str(optimize_c(i)) & "   " & x
+                x = Str(kingaku_cal(i)) & "円:" & Str(optimize_c(i)) & "   " & x
                 flag = True
             End If
         Next i
@@ -352,13 +352,13 @@ Partial Public Class mondai
     ''' </summary>
     Private Sub calc_saiteki()
 
-        Dim i, j, nketa As Integer
+        Dim i, j, klen As Integer
         Dim sign(9) As Integer
         Dim front, startn As Integer
         Dim nedan_keta(5) As Integer
         Dim ficchiflag(5) As Boolean
 
-        nketacalc(nedan, nedan_keta, nketa)
+        nketacalc(nedan, nedan_keta, klen)
 
         For i = 0 To 8
             optimize_c(i) = 0
@@ -372,7 +372,7 @@ Partial Public Class mondai
 
         ' ficchi still runs for every digit after a failure. maxficchi is the first failed digit,
         ' or 99 when none failed.
-        For i = 0 To nketa - 2
+        For i = 0 To klen - 2
             ficchiflag(i) = False
             ficchiflag(i) = ficchi(i, nedan_keta(i))
             total = total And ficchiflag(i)
@@ -380,7 +380,7 @@ Partial Public Class mondai
         Next
 
         If maxficchi = 0 Then
-            For i = nketa - 2 To 0 Step -1
+            For i = klen - 2 To 0 Step -1
                 If ficchiflag(i) = False Then
                     front = zoka(i, nedan_keta(i))
                     startn = front \ 2
@@ -406,7 +406,7 @@ Partial Public Class mondai
                 End If
             Next i
         Else
-            For i = nketa - 2 To 0 Step -1
+            For i = klen - 2 To 0 Step -1
                 If ficchiflag(i) = False Then
                     front = zoka(i, nedan_keta(i))
                     startn = front \ 2

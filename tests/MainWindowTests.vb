@@ -41,7 +41,7 @@ Public Class MainWindowTests
             Assert.Equal("お金のはらい方を練習しよう  [level1]", f.Text)
             Dim total = 0
             For k = 0 To 8
-                total += f.mon.osaihu_c(k) * f.mon.kigaku_cal(k)
+                total += f.mon.osaihu_c(k) * f.mon.kingaku_cal(k)
                 Assert.Equal(Math.Min(4, f.mon.osaihu_c(k)), If(k > 5, Shown(f.mon.pic2, 8 - k), Shown(f.mon.pic, 5 - k)))
             Next
             Assert.Equal(total, f.mon.subete)
