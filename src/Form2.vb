@@ -103,7 +103,6 @@ Public Class Form2
     End Sub
 
     Private Sub ComboBox13_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox13.DropDown
-        Dim ff As String
         Dim fn As String
         ComboBox13.Items.Clear()
         Try
@@ -113,8 +112,7 @@ Public Class Form2
             My.Computer.FileSystem.CurrentDirectory, _
             Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.dat")
 
-                ff = sFileName
-                fn = My.Computer.FileSystem.GetName(ff)
+                fn = My.Computer.FileSystem.GetName(sFileName)
                 ' This removes the 4 characters of ".dat", so "level1.dat" is listed as "level1".
                 ComboBox13.Items.Add(VB.Left(fn, Len(fn) - 4))
             Next
@@ -240,15 +238,15 @@ Public Class Form2
 
             i = InStr(fdata, vbCr)
             ' These lines read back the "True"/"False" text that Boolean.ToString wrote.
-            CheckBox2.Checked = CType(VB.Left(fdata, i - 1), Boolean)
+            CheckBox2.Checked = VB.Left(fdata, i - 1)
             fdata = VB.Right(fdata, Len(fdata) - i)
 
             i = InStr(fdata, vbCr)
-            CheckBox3.Checked = CType(VB.Left(fdata, i - 1), Boolean)
+            CheckBox3.Checked = VB.Left(fdata, i - 1)
             fdata = VB.Right(fdata, Len(fdata) - i)
 
             i = InStr(fdata, vbCr)
-            CheckBox4.Checked = CType(VB.Left(fdata, i - 1), Boolean)
+            CheckBox4.Checked = VB.Left(fdata, i - 1)
             fdata = VB.Right(fdata, Len(fdata) - i)
 
             i = InStr(fdata, vbCr)
@@ -299,10 +297,10 @@ Public Class Form2
                 ' by 3.2, 40 becomes 128, so a second click leaves it alone. Top becomes
                 ' Top*3.2-480, so 200 gives 160. Left 50 gives 160.
                 If mon.pic(x, y).Height <= 40 Then
-                    mon.pic(x, y).Height = CInt(mon.pic(x, y).Height * shrink)
-                    mon.pic(x, y).Width = CInt(mon.pic(x, y).Width * shrink)
-                    mon.pic(x, y).Top = CInt(mon.pic(x, y).Top * shrink - 150 * shrink)
-                    mon.pic(x, y).Left = CInt(mon.pic(x, y).Left * shrink)
+                    mon.pic(x, y).Height = mon.pic(x, y).Height * shrink
+                    mon.pic(x, y).Width = mon.pic(x, y).Width * shrink
+                    mon.pic(x, y).Top = mon.pic(x, y).Top * shrink - 150 * shrink
+                    mon.pic(x, y).Left = mon.pic(x, y).Left * shrink
                 End If
             Next
         Next
@@ -310,10 +308,10 @@ Public Class Form2
         For x = 0 To UBound(mon.pic2) - 1
             For y = 0 To 3
                 If mon.pic2(x, y).Height <= 40 Then
-                    mon.pic2(x, y).Height = CInt(mon.pic2(x, y).Height * shrink)
-                    mon.pic2(x, y).Width = CInt(mon.pic2(x, y).Width * shrink)
-                    mon.pic2(x, y).Top = CInt(mon.pic2(x, y).Top * shrink - 150 * shrink)
-                    mon.pic2(x, y).Left = CInt(mon.pic2(x, y).Left * shrink)
+                    mon.pic2(x, y).Height = mon.pic2(x, y).Height * shrink
+                    mon.pic2(x, y).Width = mon.pic2(x, y).Width * shrink
+                    mon.pic2(x, y).Top = mon.pic2(x, y).Top * shrink - 150 * shrink
+                    mon.pic2(x, y).Left = mon.pic2(x, y).Left * shrink
                 End If
             Next
         Next

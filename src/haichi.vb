@@ -1,7 +1,5 @@
 Public Class haichi
 
-    Dim m_width As Integer
-    Dim m_height As Integer
     Dim m_gyo As Integer
     Dim m_retu As Integer
 

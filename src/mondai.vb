@@ -18,7 +18,6 @@ Partial Public Class mondai
     ''' </summary>
     Public kari5() As Integer = New Integer(5) {}
     Public pic(6, 4) As PictureBox
-    Public pi As PictureBox
     Public pic2(3, 4) As PictureBox
 
     Sub New(ByVal frm As Object, ByVal waku As Rectangle, ByRef picturebox1 As PictureBox)
@@ -116,8 +115,6 @@ Partial Public Class mondai
         Dim fon As New Font("MS 明朝", 10)
         Dim pen1 As New Pen(Color.Black)
 
-        Dim keta(5) As Integer
-
         Dim gzr0, gzr As Rectangle
 
 
@@ -194,11 +191,9 @@ Partial Public Class mondai
 
             If frm.CheckBox2.Checked = True Then
                 For i = 0 To 2
-                    Dim x As Integer
                     ' Gives 0, 1 or 2 with chances 1/4, 1/2, 1/4. The notes stay 0 when the box is
                     ' unchecked.
-                    x = Int(Rnd() * 2 + 0.5)
-                    osaihu_c(2 - i + 6) = x
+                    osaihu_c(2 - i + 6) = Int(Rnd() * 2 + 0.5)
                 Next
             End If
 
@@ -266,7 +261,7 @@ Partial Public Class mondai
     Public Function tasikame(ByRef x As String) As Integer
 
         Dim i, j As Integer
-        Dim kingk, dikin As Integer
+        Dim kingk As Integer
         Dim fikin As Integer
 
         Dim flag As Boolean = False
@@ -286,7 +281,6 @@ Partial Public Class mondai
                     If pic(i, j).Height < 40 And pic(i, j).Visible = True Then
                         harau_c(5 - i) += 1
                         kingk = kingk + kingaku(i)
-                    ElseIf pic(i, j).Visible = True Then
                     End If
                 Next j
             Next i
@@ -297,7 +291,6 @@ Partial Public Class mondai
                     If pic2(i, j).Height < 40 And pic2(i, j).Visible = True Then
                         harau_c(2 - i + 6) += 1
                         kingk = kingk + kingaku2(i)
-                    ElseIf pic2(i, j).Visible = True Then
                     End If
 
                 Next j
@@ -305,7 +298,6 @@ Partial Public Class mondai
 
             ' This is the change, negative when short. It stays 0 when dispflag is False.
             fikin = kingk - nedan
-            dikin = subete - kingk
 
         End If
         calc_saiteki()
@@ -353,7 +345,6 @@ Partial Public Class mondai
     Private Sub calc_saiteki()
 
         Dim i, j, klen As Integer
-        Dim sign(9) As Integer
         Dim front, startn As Integer
         Dim nedan_keta(5) As Integer
         Dim ficchiflag(5) As Boolean
@@ -363,7 +354,6 @@ Partial Public Class mondai
         For i = 0 To 8
             optimize_c(i) = 0
             saihu_c(i) = osaihu_c(i)
-            sign(i) = 0
         Next
 
         front = 0
@@ -373,7 +363,6 @@ Partial Public Class mondai
         ' ficchi still runs for every digit after a failure. maxficchi is the first failed digit,
         ' or 99 when none failed.
         For i = 0 To klen - 2
-            ficchiflag(i) = False
             ficchiflag(i) = ficchi(i, nedan_keta(i))
             total = total And ficchiflag(i)
             If total = False And maxficchi = 99 Then maxficchi = i
@@ -393,7 +382,6 @@ Partial Public Class mondai
                         If front Mod 2 = 1 Then
                             saihu_c(front - 1) = saihu_c(front - 1) + optimize_c(front - 1)
                             optimize_c(front - 1) = 0
-                        Else
                         End If
                     End If
                     For j = startn - 1 To maxficchi + 1 Step -1
@@ -410,12 +398,10 @@ Partial Public Class mondai
                 If ficchiflag(i) = False Then
                     front = zoka(i, nedan_keta(i))
                     startn = front \ 2
-                    j = startn - 1
                     If ficchiflag(startn) = True Then
                         If front Mod 2 = 1 Then
                             saihu_c(front - 1) = saihu_c(front - 1) + optimize_c(front - 1)
                             optimize_c(front - 1) = 0
-                        Else
                         End If
                     End If
                     For j = startn - 1 To maxficchi Step -1
