@@ -128,17 +128,17 @@ Partial Public Class mondai
         gzr.Height = m_waku.Height + 20 * bai
         gzr.Width = m_waku.Width + 20 * bai
 
-        Dim grx1, grx2, grx3, grx4 As Integer
+        Dim ones, tens, hundreds, thousands As Integer
 
 
         ' Gives low to high inclusive, with both ends half as likely. For example, digits 3, 0, 5,
         ' 1 make a price of 1503.
-        grx1 = Int(frm.ComboBox20.Text) + Int((Rnd() * (frm.ComboBox21.Text - frm.ComboBox20.Text)) + 0.5)
-        grx2 = Int(frm.ComboBox18.Text) + Int((Rnd() * (frm.ComboBox19.Text - frm.ComboBox18.Text)) + 0.5)
-        grx3 = Int(frm.ComboBox16.Text) + Int((Rnd() * (frm.ComboBox17.Text - frm.ComboBox16.Text)) + 0.5)
-        grx4 = Int(frm.ComboBox14.Text) + Int((Rnd() * (frm.ComboBox15.Text - frm.ComboBox14.Text)) + 0.5)
+        ones = Int(frm.ComboBox20.Text) + Int((Rnd() * (frm.ComboBox21.Text - frm.ComboBox20.Text)) + 0.5)
+        tens = Int(frm.ComboBox18.Text) + Int((Rnd() * (frm.ComboBox19.Text - frm.ComboBox18.Text)) + 0.5)
+        hundreds = Int(frm.ComboBox16.Text) + Int((Rnd() * (frm.ComboBox17.Text - frm.ComboBox16.Text)) + 0.5)
+        thousands = Int(frm.ComboBox14.Text) + Int((Rnd() * (frm.ComboBox15.Text - frm.ComboBox14.Text)) + 0.5)
 
-        nedan = grx1 + grx2 * 10 + grx3 * 100 + grx4 * 1000
+        nedan = ones + tens * 10 + hundreds * 100 + thousands * 1000
 
         If dispflag Then
             mainForm.LNEDAN.Text = Str(nedan) & "円"
